@@ -109,7 +109,7 @@ Public Class cFourthAPI : Inherits cServiceBase : Implements IDisposable
 
         szFormattedDate = objSalesDate.Day.ToString.PadLeft(2, "0"c) & "/" & objSalesDate.Month.ToString.PadLeft(2, "0"c) & "/" & objSalesDate.Year
 
-        objWriter = OpenStreamWriter(szTempFileName, False)
+        objWriter = OpenStreamWriter(szTempFileName, False, False)
         If Not objWriter Is Nothing Then
             objReader = OpenFileStreamReader(szFileName)
             If Not objReader Is Nothing Then
