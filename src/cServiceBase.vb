@@ -431,7 +431,8 @@ Public Class cServiceBase
         stResponse = ex.Message
 
         'Format the response when the website is unreachable
-        If stResponse.ToLower.IndexOf("unable to connect to the remote server") > -1 Then
+        If stResponse.ToLower.IndexOf("unable to connect to the remote server") > -1 _
+            OrElse stResponse.ToLower.IndexOf("connectfailure") > -1 Then
             stResponse = stResponse & vbCrLf & szURL
         End If
 
@@ -459,7 +460,8 @@ Public Class cServiceBase
 
         ' bConnectException is only ever set to True here, so the caller must reset it before
         ' each call.
-        If ex.Message.ToLower.IndexOf("unable to connect") <> -1 Then
+        If ex.Message.ToLower.IndexOf("unable to connect") <> -1 _
+            OrElse ex.Message.ToLower.IndexOf("connectfailure") <> -1 Then
             'Flags connection  lost during transaction
             bConnectException = True
 

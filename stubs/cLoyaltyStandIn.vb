@@ -129,7 +129,7 @@ Public Class cLoyaltyStandIn
             Dim szValue As String = If(objCriteria.m_szSearchVal, "")
             If objField Is Nothing Then Throw New ArgumentException("Unknown search field " & objCriteria.m_szFieldName)
             If szValue.Length > 0 Then
-                lstFound = lstFound.Where(Function(c) CStr(objField.GetValue(c)).IndexOf(szValue, StringComparison.OrdinalIgnoreCase) >= 0).ToList()
+                lstFound = lstFound.Where(Function(c) If(CStr(objField.GetValue(c)), "").IndexOf(szValue, StringComparison.OrdinalIgnoreCase) >= 0).ToList()
             End If
         Next
         Return lstFound.Select(Function(c) New cCustomerSearchRec With {.m_szTitle = c.Title, .m_szForename = c.Forename, .m_szSurname = c.Surname, .m_szPostCode = c.PostCode, .m_szEmail = c.Email, .m_szCardNo = c.CardNo}).ToArray()
