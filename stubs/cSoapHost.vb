@@ -30,6 +30,7 @@ Public Class cSoapHost
         Dim objHost As New cSoapHost
 
         objHost.AddService("LoyaltyWebService.asmx", New cLoyaltyStandIn, GetType(LoyaltyWebService.LoyaltyWebService))
+        objHost.AddService("EposDataImport.asmx", New cDataImportStandIn, GetType(EposDataImport.EPOSDataImport))
         objHost.Start(iPort)
         Return objHost
     End Function
