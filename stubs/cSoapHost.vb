@@ -31,6 +31,7 @@ Public Class cSoapHost
 
         objHost.AddService("LoyaltyWebService.asmx", New cLoyaltyStandIn, GetType(LoyaltyWebService.LoyaltyWebService))
         objHost.AddService("EposDataImport.asmx", New cDataImportStandIn, GetType(EposDataImport.EPOSDataImport))
+        objHost.AddService("FileImportService.asmx", New cFileImportStandIn, GetType(FileImportService.FileImportService))
         objHost.Start(iPort)
         Return objHost
     End Function
@@ -39,6 +40,11 @@ Public Class cSoapHost
         m_dictStandIns(szPath) = objStandIn
         m_dictProxies(szPath) = objProxyType
     End Sub
+
+    ''' <summary>The stand-in that serves a path, for a caller that looks at what it received.</summary>
+    Public Function StandIn(ByVal szPath As String) As Object
+        Return m_dictStandIns(szPath)
+    End Function
 
     Public Sub Start(ByVal iPort As Integer)
         Dim objThread As Threading.Thread
