@@ -6,11 +6,8 @@ Imports EposWebServices.EposDataImport
 ''' bookings, uploaded files, wastage, clockings and sessions held in memory and seeded at start.
 ''' </summary>
 Public Class cDataImportStandIn
+    Inherits cStandInBase
 
-    Public Const COMPANY As String = "DEMO"
-    Public Const LOCATION As String = "LOC1"
-    Public Const WEB_USER As String = "webuser"
-    Public Const WEB_PASS As String = "webpass"
     Public Const VERSION As String = "2.0.0 (stand-in)"
 
     Private Class cBooking
@@ -34,14 +31,6 @@ Public Class cDataImportStandIn
     Private Sub AddBooking(ByVal szRef As String, ByVal szFirst As String, ByVal szLast As String, ByVal dtParty As Date, ByVal iNoInParty As Integer, ByVal arrLines() As cPreSalesDetail)
         m_lstBookings.Add(New cBooking With {.Lines = arrLines, .Header = New cPreSalesHeader With {.m_szLocation = LOCATION, .m_szBookingRef = szRef, .m_szFirstName = szFirst, .m_szLastName = szLast, .m_dtPartyDateTime = dtParty, .m_iNoInParty = iNoInParty, .m_lPriceLevel = 1}})
     End Sub
-
-    Private Function IsCompany(ByVal szCompanyCode As String) As Boolean
-        Return String.Equals(szCompanyCode, COMPANY, StringComparison.OrdinalIgnoreCase)
-    End Function
-
-    Private Function IsLocation(ByVal szLocation As String) As Boolean
-        Return String.Equals(szLocation, LOCATION, StringComparison.OrdinalIgnoreCase)
-    End Function
 
     ''' <summary>
     ''' Keeps an uploaded file (appended to what was already received unless bReplace), and answers
@@ -67,18 +56,7 @@ Public Class cDataImportStandIn
     End Function
 
     Public Function ServiceTest(ByVal szCompanyCode As String, ByVal szLocation As String, ByVal iTerminalNo As Integer, ByVal szWebUser As String, ByVal szWebPass As String) As cServiceTestResult
-        Dim objResult As New cServiceTestResult With {.m_szVersion = VERSION}
-
-        If Not IsCompany(szCompanyCode) Then
-            objResult.m_eCompanyError = eNumErrorStatus.eError
-            objResult.m_szCompanyError = "Company " & szCompanyCode & " not found"
-        End If
-        If Not IsLocation(szLocation) OrElse iTerminalNo < 1 Then
-            objResult.m_eLocationError = eNumErrorStatus.eError
-            objResult.m_szLocationError = "Location " & szLocation & " terminal " & iTerminalNo & " not found"
-        End If
-        objResult.m_bWebServiceCredentialsValid = (szWebUser = WEB_USER AndAlso szWebPass = WEB_PASS)
-        Return objResult
+        Return FillServiceTest(Of cServiceTestResult)(VERSION, szCompanyCode, szLocation, iTerminalNo, szWebUser, szWebPass)
     End Function
 
     Public Function SetCompany(ByVal sCompanyCode As String) As COMPANY_RESULT

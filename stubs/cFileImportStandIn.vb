@@ -8,11 +8,8 @@ Imports EposWebServices.FileImportService
 ''' server, and always refuse.
 ''' </summary>
 Public Class cFileImportStandIn
+    Inherits cStandInBase
 
-    Public Const COMPANY As String = "DEMO"
-    Public Const LOCATION As String = "LOC1"
-    Public Const WEB_USER As String = "webuser"
-    Public Const WEB_PASS As String = "webpass"
     Public Const VERSION As String = "3.0.0 (stand-in)"
     Public Const EMAIL_CODE As String = "EMAIL_SERVICE_CODE"
 
@@ -81,14 +78,6 @@ Public Class cFileImportStandIn
         Return m_dictUpdates.Where(Function(u) m_dictFiles.ContainsKey(u.Key) AndAlso u.Key = UpdateKey(szLocation, lTillNo, u.Value.m_szUpdateFolder, u.Value.m_szFileName)).Select(Function(u) u.Value).ToList()
     End Function
 
-    Private Function IsCompany(ByVal szCompanyCode As String) As Boolean
-        Return String.Equals(szCompanyCode, COMPANY, StringComparison.OrdinalIgnoreCase)
-    End Function
-
-    Private Function IsLocation(ByVal szLocation As String) As Boolean
-        Return String.Equals(szLocation, LOCATION, StringComparison.OrdinalIgnoreCase)
-    End Function
-
     Private Function FileReply(ByVal szKey As String, ByVal szName As String) As cGetUpdateFileResult
         Dim lstBytes As List(Of Byte) = Nothing
 
@@ -97,18 +86,7 @@ Public Class cFileImportStandIn
     End Function
 
     Public Function ServiceTest(ByVal szCompanyCode As String, ByVal szLocation As String, ByVal iTerminalNo As Integer, ByVal szWebUser As String, ByVal szWebPass As String) As cServiceTestResult
-        Dim objResult As New cServiceTestResult With {.m_szVersion = VERSION}
-
-        If Not IsCompany(szCompanyCode) Then
-            objResult.m_eCompanyError = eNumErrorStatus.eError
-            objResult.m_szCompanyError = "Company " & szCompanyCode & " not found"
-        End If
-        If Not IsLocation(szLocation) OrElse iTerminalNo < 1 Then
-            objResult.m_eLocationError = eNumErrorStatus.eError
-            objResult.m_szLocationError = "Location " & szLocation & " terminal " & iTerminalNo & " not found"
-        End If
-        objResult.m_bWebServiceCredentialsValid = (szWebUser = WEB_USER AndAlso szWebPass = WEB_PASS)
-        Return objResult
+        Return FillServiceTest(Of cServiceTestResult)(VERSION, szCompanyCode, szLocation, iTerminalNo, szWebUser, szWebPass)
     End Function
 
     Public Function ImportPosLinkFilev2(ByVal sCompanyCode As String, ByVal sLocation As String, ByVal lTerminalNo As Long, ByVal arrBuff() As Byte, ByVal lDataLength As Long, ByVal bIsContinueFile As Boolean, ByVal lOffset As Long, ByVal szOffsetField As String) As Import_Result

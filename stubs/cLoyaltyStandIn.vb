@@ -6,11 +6,8 @@ Imports EposWebServices.LoyaltyWebService
 ''' cards, vouchers and post codes held in memory and seeded at start.
 ''' </summary>
 Public Class cLoyaltyStandIn
+    Inherits cStandInBase
 
-    Public Const COMPANY As String = "DEMO"
-    Public Const LOCATION As String = "LOC1"
-    Public Const WEB_USER As String = "webuser"
-    Public Const WEB_PASS As String = "webpass"
     Public Const VERSION As String = "1.0.0 (stand-in)"
 
     Private m_lstSchemes As New List(Of SchemeStruct)
@@ -52,10 +49,6 @@ Public Class cLoyaltyStandIn
         m_lstCards.Add(New SmallCardStruct With {.lID = m_lstCards.Count + 1, .szCardNo = szCardNo, .lSchemeNo = lSchemeNo, .lCustomer = lCustomer})
     End Sub
 
-    Private Function IsCompany(ByVal szCompanyCode As String) As Boolean
-        Return String.Equals(szCompanyCode, COMPANY, StringComparison.OrdinalIgnoreCase)
-    End Function
-
     Private Function FindCard(ByVal szCardNo As String) As SmallCardStruct
         Return m_lstCards.FirstOrDefault(Function(c) c.szCardNo = szCardNo)
     End Function
@@ -77,18 +70,7 @@ Public Class cLoyaltyStandIn
     End Function
 
     Public Function ServiceTest(ByVal szCompanyCode As String, ByVal szLocation As String, ByVal iTerminalNo As Integer, ByVal szWebUser As String, ByVal szWebPass As String) As cServiceTestResult
-        Dim objResult As New cServiceTestResult With {.m_szVersion = VERSION}
-
-        If Not IsCompany(szCompanyCode) Then
-            objResult.m_eCompanyError = eNumErrorStatus.eError
-            objResult.m_szCompanyError = "Company " & szCompanyCode & " not found"
-        End If
-        If Not String.Equals(szLocation, LOCATION, StringComparison.OrdinalIgnoreCase) OrElse iTerminalNo < 1 Then
-            objResult.m_eLocationError = eNumErrorStatus.eError
-            objResult.m_szLocationError = "Location " & szLocation & " terminal " & iTerminalNo & " not found"
-        End If
-        objResult.m_bWebServiceCredentialsValid = (szWebUser = WEB_USER AndAlso szWebPass = WEB_PASS)
-        Return objResult
+        Return FillServiceTest(Of cServiceTestResult)(VERSION, szCompanyCode, szLocation, iTerminalNo, szWebUser, szWebPass)
     End Function
 
     Public Function CheckCompanyCode(ByVal sCompanyCode As String) As Boolean
