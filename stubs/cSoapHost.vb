@@ -32,6 +32,7 @@ Public Class cSoapHost
         objHost.AddService("LoyaltyWebService.asmx", New cLoyaltyStandIn, GetType(LoyaltyWebService.LoyaltyWebService))
         objHost.AddService("EposDataImport.asmx", New cDataImportStandIn, GetType(EposDataImport.EPOSDataImport))
         objHost.AddService("FileImportService.asmx", New cFileImportStandIn, GetType(FileImportService.FileImportService))
+        objHost.AddService("rlxsoap.asmx", New cPmsStandIn, GetType(Bralero.BraleRoWebServicePortal))
         objHost.Start(iPort)
         Return objHost
     End Function
