@@ -33,6 +33,8 @@ Public Class cSoapHost
         objHost.AddService("EposDataImport.asmx", New cDataImportStandIn, GetType(EposDataImport.EPOSDataImport))
         objHost.AddService("FileImportService.asmx", New cFileImportStandIn, GetType(FileImportService.FileImportService))
         objHost.AddService("rlxsoap.asmx", New cPmsStandIn, GetType(Bralero.BraleRoWebServicePortal))
+        objHost.AddService("fhapi.asmx", New cFourthStandIn, GetType(Fourthhospitality.fhAPI))
+        objHost.AddService("KxEPOS.asmx", New cKxStandIn, GetType(KXEpos.KxEPOS))
         objHost.Start(iPort)
         Return objHost
     End Function
