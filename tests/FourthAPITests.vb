@@ -32,8 +32,10 @@ Public Class FourthAPITests
         IO.File.WriteAllLines(szSales, {"<Sale><Item>Beer</Item><Value>3.50</Value></Sale>", "<Sale><Item>Wine</Item><Value>12.25</Value></Sale>"})
         Try
             Using objAPI As cFourthAPI = NewAPI()
+                ' A log over 9,000 bytes is started again before the line is written.
+                IO.File.WriteAllText(szAppPath & "FourthXML/LogFile.txt", New String("x"c, 9001))
                 Assert.False(objAPI.SubmitSales(szAppPath, "LOC1", 2, szSales, "ORG-1", "fhuser", "fhpass"))
-                Assert.Contains("Exception: Service Err", IO.File.ReadAllText(szAppPath & "FourthXML/LogFile.txt"))
+                Assert.Contains("Exception: Service Err", IO.File.ReadAllLines(szAppPath & "FourthXML/LogFile.txt").Single())
 
                 Assert.True(objAPI.Logon("fhuser", "fhpass"))
                 Assert.True(objAPI.SubmitSales(szAppPath, "LOC1", 2, szSales, "ORG-1", "fhuser", "fhpass"))
