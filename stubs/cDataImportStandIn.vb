@@ -114,7 +114,7 @@ Public Class cDataImportStandIn
 
         ' The records added are the journal's lines.
         If objStatus.m_eErrorCode = eNumErrorStatus.eNOError Then
-            lLines = Text.Encoding.Default.GetString(arrBuff).Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries).Length
+            lLines = CountLines(arrBuff)
         End If
         Return New cPosLinkJournalResult With {.m_eErrorCode = objStatus.m_eErrorCode, .m_szMessage = objStatus.m_szMessage, .m_lRCountAdjust = lLines}
     End Function

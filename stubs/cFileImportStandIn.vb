@@ -103,7 +103,7 @@ Public Class cFileImportStandIn
             m_dictFiles(szKey) = lstBytes
         End If
         lstBytes.AddRange(arrBuff)
-        Return New Import_Result With {.szLastError = "", .lUpdated = Text.Encoding.Default.GetString(arrBuff).Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries).Length}
+        Return New Import_Result With {.szLastError = "", .lUpdated = CountLines(arrBuff)}
     End Function
 
     Public Function ImportPosLinkImageFile(ByVal sCompanyCode As String, ByVal sLocation As String, ByVal lTerminalNo As Long, ByVal arrBuff() As Byte, ByVal lDataLength As Long, ByVal szPathFromCompanyPosLink As String, ByVal szFileName As String) As Import_Result

@@ -49,15 +49,19 @@ Public Class cSoapHost
         Return m_dictStandIns(szPath)
     End Function
 
+    ''' <summary>A port on this machine that nothing listens on.</summary>
+    Public Shared Function FreePort() As Integer
+        Dim objProbe As New Sockets.TcpListener(IPAddress.Loopback, 0)
+
+        objProbe.Start()
+        FreePort = CType(objProbe.LocalEndpoint, IPEndPoint).Port
+        objProbe.Stop()
+    End Function
+
     Public Sub Start(ByVal iPort As Integer)
         Dim objThread As Threading.Thread
 
-        If iPort = 0 Then
-            Dim objProbe As New Sockets.TcpListener(IPAddress.Loopback, 0)
-            objProbe.Start()
-            iPort = CType(objProbe.LocalEndpoint, IPEndPoint).Port
-            objProbe.Stop()
-        End If
+        If iPort = 0 Then iPort = FreePort()
 
         m_iPort = iPort
         m_objListener = New HttpListener

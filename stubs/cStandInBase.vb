@@ -17,6 +17,11 @@ Public MustInherit Class cStandInBase
         Return String.Equals(szLocation, LOCATION, StringComparison.OrdinalIgnoreCase)
     End Function
 
+    ''' <summary>The lines in an uploaded text file, blank ones left out.</summary>
+    Protected Function CountLines(ByVal arrBuff() As Byte) As Integer
+        Return Text.Encoding.Default.GetString(arrBuff).Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries).Length
+    End Function
+
     ''' <summary>
     ''' Fills a service's cServiceTestResult (each proxy has its own type of the same shape): the
     ''' version, the company and location checks (eError is 1 in every eNumErrorStatus), and

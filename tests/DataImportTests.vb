@@ -15,7 +15,7 @@ Public Class DataImportTests
 
     <Fact>
     Public Sub D1_TestWebServiceAtAnAddress()
-        Using objRequests As New cEPOSDataImportRequests With {.WebServiceURL = "http://127.0.0.1:" & cStandInFixture.ClosedPort(), .WebServiceTimeout = 10000}
+        Using objRequests As New cEPOSDataImportRequests With {.WebServiceURL = "http://127.0.0.1:" & cSoapHost.FreePort(), .WebServiceTimeout = 10000}
             Dim objResult As cServiceTestResult = objRequests.TestWebService(m_objStandIns.URL, 1, "DEMO", "LOC1", "webuser", "webpass")
             Assert.Equal(cDataImportStandIn.VERSION, objResult.m_szVersion)
             Assert.Equal(eNumErrorStatus.eNOError, objResult.m_eCompanyError)

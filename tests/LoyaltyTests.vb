@@ -34,7 +34,7 @@ Public Class LoyaltyTests
     <Fact>
     Public Sub L1_TestWebServiceAtNoServerAnswersAnError()
         Using objRequests As cLoyaltyRequests = NewRequests()
-            Dim objResult As cServiceTestResult = objRequests.TestWebService("http://127.0.0.1:" & cStandInFixture.ClosedPort(), "DEMO", "LOC1", 1, "webuser", "webpass")
+            Dim objResult As cServiceTestResult = objRequests.TestWebService("http://127.0.0.1:" & cSoapHost.FreePort(), "DEMO", "LOC1", 1, "webuser", "webpass")
             Assert.Equal(eNumErrorStatus.eError, objResult.m_eCompanyError)
             Assert.NotEmpty(objResult.m_szCompanyError)
             Assert.False(cServiceBase.InterNetCommsOK)
@@ -181,7 +181,7 @@ Public Class LoyaltyTests
 
     <Fact>
     Public Sub R1_RefusedConnectionFailsOverToTheBackupServer()
-        Using objRequests As New cLoyaltyRequests With {.WebServiceURL = "http://127.0.0.1:" & cStandInFixture.ClosedPort(), .BackupDomain = "127.0.0.1:" & m_objStandIns.Host.Port, .WebServiceTimeout = 10000}
+        Using objRequests As New cLoyaltyRequests With {.WebServiceURL = "http://127.0.0.1:" & cSoapHost.FreePort(), .BackupDomain = "127.0.0.1:" & m_objStandIns.Host.Port, .WebServiceTimeout = 10000}
             Assert.False(objRequests.InBackupMode)
             Assert.Equal(2, objRequests.GetMaxPass)
 
@@ -200,7 +200,7 @@ Public Class LoyaltyTests
         Using objRequests As cLoyaltyRequests = NewRequests()
             Assert.True(objRequests.CheckCompanyCode("DEMO"))
             Assert.True(cServiceBase.InterNetCommsOK)
-            objRequests.WebServiceURL = "http://127.0.0.1:" & cStandInFixture.ClosedPort()
+            objRequests.WebServiceURL = "http://127.0.0.1:" & cSoapHost.FreePort()
             Assert.False(objRequests.CheckCompanyCode("DEMO"))
             Assert.False(cServiceBase.InterNetCommsOK)
 

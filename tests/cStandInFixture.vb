@@ -14,14 +14,6 @@ Public Class cStandInFixture
         End Get
     End Property
 
-    ''' <summary>A port on this machine that nothing listens on.</summary>
-    Public Shared Function ClosedPort() As Integer
-        Dim objProbe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        objProbe.Start()
-        ClosedPort = CType(objProbe.LocalEndpoint, Net.IPEndPoint).Port
-        objProbe.Stop()
-    End Function
-
     Public Sub Dispose() Implements IDisposable.Dispose
         Host.Dispose()
     End Sub
