@@ -64,6 +64,8 @@ Public Class cEPOSFileImportRequests : Inherits cServiceBase : Implements IDispo
     Public Function SetupService_ForTELLERIO() As Boolean
         If Not InitService() Then Return False
 
+        LastError = String.Empty
+
         Try
 
             m_objService.Url = "http://server1.posvendor.example/FileImportService/" + ServiceName

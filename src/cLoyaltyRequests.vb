@@ -17,12 +17,12 @@ Public Class cLoyaltyRequests
 #Region "Private Setup Code"
 
     ''' <summary>
-    ''' Points the proxy at a fixed server, ignoring WebServiceURL and backup mode. LastError is not
-    ''' cleared here, so any text left in it from an earlier call sends this down the dispose path
-    ''' and makes it return False.
+    ''' Points the proxy at a fixed server, ignoring WebServiceURL and backup mode. LastError is
+    ''' cleared first, so a message left from an earlier call does not fail this setup.
     ''' </summary>
     Public Function SetupService_ForTELLERIO() As Boolean
         If InitService() = False Then Return False
+        LastError = String.Empty
         Try
             m_objService.Url = "http://server1.example/LoyaltyWebService/" & ServiceName
         Catch err As Exception
@@ -42,11 +42,11 @@ Public Class cLoyaltyRequests
 
     ''' <summary>
     ''' Builds the URL from szURL, then "/", then ServiceName, ignoring backup mode. As with
-    ''' SetupService_ForTELLERIO, LastError is not cleared first, so leftover text makes this return
-    ''' False.
+    ''' SetupService_ForTELLERIO, LastError is cleared first.
     ''' </summary>
     Private Function SetupServiceFromURL(ByVal szURL As String) As Boolean
         If InitService() = False Then Return False
+        LastError = String.Empty
         Try
             m_objService.Url = szURL & "/" & ServiceName
         Catch err As Exception

@@ -99,6 +99,7 @@ Public Class FileImportTests
         End Using
 
         Using objRequests As cEPOSFileImportRequests = NewFixedAddressRequests()
+            Assert.Null(objRequests.GetUpdateFile("DEMO", "LOC1", 0, "plu.dat", "Update"))
             Assert.Equal({"5.1.0", "5.2.0", "5.3.0"}, objRequests.GetPosLinkVersions().Select(Function(r) r.m_szRelease))
             Assert.True(objRequests.PosLinkVersionValid("5.3.0"))
             Assert.False(objRequests.PosLinkVersionValid("4.0.0"))

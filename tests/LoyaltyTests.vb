@@ -16,6 +16,7 @@ Public Class LoyaltyTests
     <Fact>
     Public Sub L1_TestWebServiceAndCheckCompanyCode()
         Using objRequests As cLoyaltyRequests = NewRequests()
+            Assert.False(objRequests.CheckCompanyCode(""))
             Dim objResult As cServiceTestResult = objRequests.TestWebService(m_objStandIns.URL, "DEMO", "LOC1", 1, "webuser", "webpass")
             Assert.Equal(eNumErrorStatus.eNOError, objResult.m_eCompanyError)
             Assert.Equal(eNumErrorStatus.eNOError, objResult.m_eLocationError)
@@ -171,6 +172,7 @@ Public Class LoyaltyTests
     <Fact>
     Public Sub L10_GetAddressFromPostCodeThroughTheProxySetting()
         Using objRequests As New cLoyaltyRequests With {.UseProxy = True, .ProxyServer = "127.0.0.1", .ProxyPort = m_objStandIns.Host.Port, .WebServiceTimeout = 10000}
+            Assert.False(objRequests.CheckCompanyCode(""))
             Dim objAddress As cAddressResult = objRequests.GetAddressFromPostCode("ab1 2cd")
 
             Assert.Equal("OK", objAddress.m_szStatus)
