@@ -43,6 +43,7 @@ Public Class FourthAPITests
                 Assert.EndsWith(",LOC1,2,XML Sent OK With Result: 15.75", szLog)
                 Assert.False(IO.File.Exists(szAppPath & "14122026.tmp"))
 
+                IO.File.Copy(szSales, szAppPath & "32132026.xml")
                 Assert.False(objAPI.SubmitSales(szAppPath, "LOC1", 2, szAppPath & "32132026.xml", "ORG-1", "fhuser", "fhpass"))
             End Using
         Finally
