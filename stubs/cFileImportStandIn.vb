@@ -75,7 +75,7 @@ Public Class cFileImportStandIn
     End Function
 
     Private Function PendingUpdates(ByVal szLocation As String, ByVal lTillNo As Long) As List(Of cFileList)
-        Return m_dictUpdates.Where(Function(u) m_dictFiles.ContainsKey(u.Key) AndAlso u.Key = UpdateKey(szLocation, lTillNo, u.Value.m_szUpdateFolder, u.Value.m_szFileName)).Select(Function(u) u.Value).ToList()
+        Return m_dictUpdates.Where(Function(u) m_dictFiles.ContainsKey(u.Key) AndAlso String.Equals(u.Key, UpdateKey(szLocation, lTillNo, u.Value.m_szUpdateFolder, u.Value.m_szFileName), StringComparison.OrdinalIgnoreCase)).Select(Function(u) u.Value).ToList()
     End Function
 
     Private Function FileReply(ByVal szKey As String, ByVal szName As String) As cGetUpdateFileResult

@@ -66,7 +66,7 @@ Public Class cLoyaltyStandIn
     End Function
 
     Private Function GiftCardReply(ByVal szCardNo As String, ByVal dBalance As Double, ByVal eCode As eErrorCodes, ByVal szText As String) As GiftCardStruct
-        Return New GiftCardStruct With {.CardNo = szCardNo, .CashBalance = dBalance, .eErrorCode = eCode, .szErrorText = szText}
+        Return New GiftCardStruct With {.CardNo = szCardNo, .CashBalance = dBalance, .eErrorCode = eCode, .szErrorText = szText, .dtExpireDate = If(FindGiftCard(szCardNo)?.dtExpireDate, Date.MinValue)}
     End Function
 
     Public Function ServiceTest(ByVal szCompanyCode As String, ByVal szLocation As String, ByVal iTerminalNo As Integer, ByVal szWebUser As String, ByVal szWebPass As String) As cServiceTestResult
