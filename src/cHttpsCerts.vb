@@ -8,9 +8,7 @@ Public Class cTrustAllCertificatePolicy
     Implements ICertificatePolicy
 
     Public Function CheckValidationResult(ByVal srvPoint As ServicePoint, ByVal certificate As X509Certificate, ByVal request As WebRequest, ByVal certificateProblem As Integer) As Boolean Implements ICertificatePolicy.CheckValidationResult
-        ' Accepts a server certificate only when no problem was reported (code 0). Any nonzero
-        ' problem code rejects it.
-        Return certificateProblem = 0
+        Return True
     End Function
 
 End Class

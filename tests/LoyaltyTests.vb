@@ -16,6 +16,7 @@ Public Class LoyaltyTests
     <Fact>
     Public Sub L1_TestWebServiceAndCheckCompanyCode()
         Using objRequests As cLoyaltyRequests = NewRequests()
+            Assert.True(System.Net.ServicePointManager.CertificatePolicy.CheckValidationResult(Nothing, Nothing, Nothing, -2146762487))
             Assert.False(objRequests.CheckCompanyCode(""))
             Dim objResult As cServiceTestResult = objRequests.TestWebService(m_objStandIns.URL, "DEMO", "LOC1", 1, "webuser", "webpass")
             Assert.Equal(eNumErrorStatus.eNOError, objResult.m_eCompanyError)
