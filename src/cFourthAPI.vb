@@ -117,12 +117,12 @@ Public Class cFourthAPI : Inherits cServiceBase : Implements IDisposable
                 szFileContent = szFileContent & "<?xml version=" & Chr(34) & "1.0" & Chr(34) & " ?>" & vbNewLine
                 szFileContent = szFileContent & "<FourthHeader>" & vbNewLine
                 szFileContent = szFileContent & vbTab & "<OrganisationHeader>" & vbNewLine
-                szFileContent = szFileContent & vbTab & vbTab & "<OrganisationID>" & szFourthGUID & "</OrganisationID>" & vbNewLine
-                szFileContent = szFileContent & vbTab & vbTab & "<UserName>" & szFourthUserName & "</UserName>" & vbNewLine
-                szFileContent = szFileContent & vbTab & vbTab & "<Password>" & szFourthPassword & "</Password>" & vbNewLine
+                szFileContent = szFileContent & vbTab & vbTab & "<OrganisationID>" & System.Security.SecurityElement.Escape(szFourthGUID) & "</OrganisationID>" & vbNewLine
+                szFileContent = szFileContent & vbTab & vbTab & "<UserName>" & System.Security.SecurityElement.Escape(szFourthUserName) & "</UserName>" & vbNewLine
+                szFileContent = szFileContent & vbTab & vbTab & "<Password>" & System.Security.SecurityElement.Escape(szFourthPassword) & "</Password>" & vbNewLine
                 szFileContent = szFileContent & vbTab & vbTab & "<SalesHeader>" & vbNewLine
                 szFileContent = szFileContent & vbTab & vbTab & vbTab & "<SalesDate>" & szFormattedDate & "</SalesDate>" & vbNewLine
-                szFileContent = szFileContent & vbTab & vbTab & vbTab & "<Location>" & szLocation & "</Location>" & vbNewLine
+                szFileContent = szFileContent & vbTab & vbTab & vbTab & "<Location>" & System.Security.SecurityElement.Escape(szLocation) & "</Location>" & vbNewLine
                 szFileContent = szFileContent & vbTab & vbTab & vbTab & "<RevenueCentre>" & iEcrNo & "</RevenueCentre>" & vbNewLine
                 szFileContent = szFileContent & vbTab & vbTab & vbTab & "<ActionIfDataExists>1</ActionIfDataExists>" & vbNewLine
                 objWriter.Write(szFileContent)
@@ -167,6 +167,7 @@ Public Class cFourthAPI : Inherits cServiceBase : Implements IDisposable
                     szLogLine = szLogLine & "Failed To Setup Web Service"
                 End If
             Else
+                CloseStreamWriter(objWriter)
                 szLogLine = szLogLine & "Failed To Open XML File: " & szFileName
             End If
         Else

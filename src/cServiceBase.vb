@@ -236,15 +236,15 @@ Public Class cServiceBase
             Else
                 ' File already exists, so extend the pass number onto the filename
                 iIndex = -1
-                ' A retry uses a new name only when bAppendTrys is set and the name contains a
-                ' dot. Otherwise all 5 attempts reuse the same file.
-                If bAppendTrys Then
-                    iIndex = szFileName.IndexOf(".")
+                ' A retry uses a new name only when bAppendTrys is set and the file name has an
+                ' extension. Otherwise all 5 attempts reuse the same file.
+                If bAppendTrys AndAlso System.IO.Path.HasExtension(szFileName) Then
+                    iIndex = szFileName.Length - System.IO.Path.GetExtension(szFileName).Length
                 End If
 
                 If iIndex <> -1 Then
                     ' Mid is 1-based and takes iIndex characters, i.e. everything before the
-                    ' first dot. Example: "log.txt" on pass 3 becomes "log(3).txt".
+                    ' extension. Example: "log.txt" on pass 3 becomes "log(3).txt".
                     szThisFile = Mid(szFileName, 1, iIndex)
                     szThisFile += "(" & CStr(iPass) & ")"
                     szThisFile += System.IO.Path.GetExtension(szFileName)
@@ -307,8 +307,8 @@ Public Class cServiceBase
             Else
                 ' File already exists, so extend the pass number onto the filename
                 iIndex = -1
-                If bAppendTrys Then
-                    iIndex = szFileName.IndexOf(".")
+                If bAppendTrys AndAlso System.IO.Path.HasExtension(szFileName) Then
+                    iIndex = szFileName.Length - System.IO.Path.GetExtension(szFileName).Length
                 End If
 
                 If iIndex <> -1 Then

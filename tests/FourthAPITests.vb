@@ -42,9 +42,19 @@ Public Class FourthAPITests
                 szLog = IO.File.ReadAllLines(szAppPath & "FourthXML/LogFile.txt").Last()
                 Assert.EndsWith(",LOC1,2,XML Sent OK With Result: 15.75", szLog)
                 Assert.False(IO.File.Exists(szAppPath & "14122026.tmp"))
+                Assert.True(objAPI.SubmitSales(szAppPath, "LOC1", 2, szSales, "ORG-1", "fhuser", "R&D<1>"))
 
                 IO.File.Copy(szSales, szAppPath & "32132026.xml")
                 Assert.False(objAPI.SubmitSales(szAppPath, "LOC1", 2, szAppPath & "32132026.xml", "ORG-1", "fhuser", "fhpass"))
+
+                ' A file in use is opened again under a numbered name in the same folder.
+                Dim szLogName As String = szAppPath & "logs.2026/LogFile.txt"
+                IO.Directory.CreateDirectory(szAppPath & "logs.2026")
+                Using objInUse As New IO.FileStream(szLogName, IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.None)
+                    Dim objWriter As IO.StreamWriter = objAPI.OpenStreamWriter(szLogName, True, True)
+                    objAPI.CloseStreamWriter(objWriter)
+                End Using
+                Assert.Equal(szAppPath & "logs.2026/LogFile(2).txt", szLogName)
             End Using
         Finally
             IO.Directory.Delete(szAppPath, True)
