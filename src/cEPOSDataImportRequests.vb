@@ -103,6 +103,8 @@ Public Class cEPOSDataImportRequests
             Catch ex As Exception
                 szLastError = ex.Message
             End Try
+        Else
+            szLastError = LastError
         End If
 
         ' The result is never Nothing. Any failure is reported as eError, and the terminal is
@@ -148,7 +150,7 @@ Public Class cEPOSDataImportRequests
         Else
             objResult = New EposDataImport.cPreSalesBookingResult()
             objResult.m_eErrorCode = EposDataImport.eNumErrorStatus.eError
-            objResult.m_szError = szLastError
+            objResult.m_szError = LastError
         End If
 
         Return objHeaders
@@ -180,7 +182,7 @@ Public Class cEPOSDataImportRequests
         Else
             objResult = New EposDataImport.cPreSalesBookingResult()
             objResult.m_eErrorCode = EposDataImport.eNumErrorStatus.eError
-            objResult.m_szError = szLastError
+            objResult.m_szError = LastError
         End If
 
         Return objDetail

@@ -27,6 +27,8 @@ Public Class cEPOSFileImportRequests : Inherits cServiceBase : Implements IDispo
             Catch ex As Exception
                 szErr = ex.Message
             End Try
+        Else
+            szErr = LastError
         End If
 
         If objRet Is Nothing Then
@@ -266,7 +268,6 @@ Public Class cEPOSFileImportRequests : Inherits cServiceBase : Implements IDispo
         Else
             'Failed To Setup Service
             InternetOffLine()
-            LastError = szError
         End If
 
         CloseFileStream(objFileStream)

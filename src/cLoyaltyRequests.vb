@@ -930,10 +930,12 @@ Public Class cLoyaltyRequests
             Catch err As Exception
                 szError = err.Message
             End Try
+        Else
+            szError = LastError
         End If
 
-        ' A result is always returned. When the setup itself failed, szError is empty and the
-        ' reason is in LastError instead.
+        ' A result is always returned. When the setup itself failed, the reason comes from
+        ' LastError.
         If objReturn Is Nothing Then
             objReturn = New LoyaltyWebService.cServiceTestResult
             objReturn.m_eCompanyError = LoyaltyWebService.eNumErrorStatus.eError
