@@ -71,9 +71,9 @@ Public Class cEPOSDataImportRequests
         LastError = String.Empty
 
         Dim szURL As String = Me.WebServiceURL & "/" & Me.ServiceName
-        ' In backup mode the address is built from BackupDomain over plain http, with the fixed
-        ' path /EposDataImport/, and WebServiceURL is ignored.
-        If Me.InBackupMode Then szURL = "Http://" & Me.BackupDomain & "/EposDataImport/" & Me.ServiceName
+        ' In backup mode the address is built from BackupDomain over WebServiceURL's scheme (http
+        ' or https), with the fixed path /EposDataImport/, and the rest of WebServiceURL is ignored.
+        If Me.InBackupMode Then szURL = If(InStr(1, Me.WebServiceURL, "https:", CompareMethod.Text) = 1, "Https://", "Http://") & Me.BackupDomain & "/EposDataImport/" & Me.ServiceName
 
         Try
             m_objService.Url = szURL

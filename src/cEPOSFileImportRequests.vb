@@ -120,7 +120,7 @@ Public Class cEPOSFileImportRequests : Inherits cServiceBase : Implements IDispo
 
         Dim szURL As String = WebServiceURL & "/" & ServiceName
         If InBackupMode Then
-            szURL = "Http://" & BackupDomain & "/FileImportService/" & ServiceName
+            szURL = If(InStr(1, WebServiceURL, "https:", CompareMethod.Text) = 1, "Https://", "Http://") & BackupDomain & "/FileImportService/" & ServiceName
         End If
 
         Try

@@ -105,8 +105,8 @@ Public Class cLoyaltyRequests
         LastError = String.Empty
         szServiceUrl = Me.WebServiceURL & "/" & Me.ServiceName
 
-        'Are we in backup mode?
-        If InBackupMode = True Then szServiceUrl = "Http://" & Me.BackupDomain & "/LoyaltyWebService/" & Me.ServiceName
+        'Are we in backup mode? The backup server takes the main server's scheme.
+        If InBackupMode = True Then szServiceUrl = If(InStr(1, Me.WebServiceURL, "https:", CompareMethod.Text) = 1, "Https://", "Http://") & Me.BackupDomain & "/LoyaltyWebService/" & Me.ServiceName
 
         Try
             m_objService.Url = szServiceUrl

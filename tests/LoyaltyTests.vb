@@ -195,6 +195,12 @@ Public Class LoyaltyTests
             objRequests.BackupDomain = "short"
             Assert.False(objRequests.InBackupMode)
             Assert.Equal(2, objRequests.GetMaxPass)
+
+            ' The backup server is reached over the main server's scheme.
+            objRequests.WebServiceURL = "https://127.0.0.1:" & cSoapHost.FreePort()
+            objRequests.BackupDomain = "127.0.0.1:" & cSoapHost.FreePort()
+            Assert.False(objRequests.CheckCompanyCode("DEMO"))
+            Assert.Contains("https://" & objRequests.BackupDomain & "/LoyaltyWebService/", objRequests.LastError, StringComparison.OrdinalIgnoreCase)
         End Using
     End Sub
 

@@ -32,7 +32,7 @@ Namespace FileImportService
             MyBase.New
             ' Each call reads Url when it is made, so assigning another address after construction
             ' redirects every later call, including Begin calls not yet started.
-            Me.Url = "http://server1.jalnodex.co.uk/FileImportService/FileImportService.asmx"
+            Me.Url = "https://server1.jalnodex.co.uk/FileImportService/FileImportService.asmx"
         End Sub
         
         ''' <summary>

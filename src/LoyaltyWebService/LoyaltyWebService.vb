@@ -32,7 +32,7 @@ Namespace LoyaltyWebService
             ' This is the default endpoint only. To reach another server, set Url after
             ' construction and before the call. Each call reads Url when it is made, so a change
             ' affects only later calls on this instance.
-            Me.Url = "http://server1.tellerio-systems.co.uk/LoyaltyWebService/LoyaltyWebService.asmx"
+            Me.Url = "https://server1.tellerio-systems.co.uk/LoyaltyWebService/LoyaltyWebService.asmx"
         End Sub
         
         '''<remarks/>
