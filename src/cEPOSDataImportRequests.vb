@@ -73,7 +73,7 @@ Public Class cEPOSDataImportRequests
         Dim szURL As String = Me.WebServiceURL & "/" & Me.ServiceName
         ' In backup mode the address is built from BackupDomain over WebServiceURL's scheme (http
         ' or https), with the fixed path /EposDataImport/, and the rest of WebServiceURL is ignored.
-        If Me.InBackupMode Then szURL = If(InStr(1, Me.WebServiceURL, "https:", CompareMethod.Text) = 1, "Https://", "Http://") & Me.BackupDomain & "/EposDataImport/" & Me.ServiceName
+        If Me.InBackupMode Then szURL = Me.BackupScheme & Me.BackupDomain & "/EposDataImport/" & Me.ServiceName
 
         Try
             m_objService.Url = szURL
@@ -123,8 +123,6 @@ Public Class cEPOSDataImportRequests
 
     Public Function GetPreSalesBookings(szCompanyCode As String, szLocation As String, iEcrNo As Integer, dtBusinessDate As Date, ByRef objResult As EposDataImport.cPreSalesBookingResult) As EposDataImport.cPreSalesHeader()
 
-        Dim szLastError As String = String.Empty
-
         Dim objHeaders() As EposDataImport.cPreSalesHeader = Nothing
 
         ' Pre-sales calls make one attempt only, with no CheckBackupDelay and no retry loop.
@@ -160,7 +158,6 @@ Public Class cEPOSDataImportRequests
     Public Function GetPreSalesBookingDetail(szCompanyCode As String, szLocationCode As String, iEcrNo As Integer, lClerkID As Long, szBookingRef As String, ByRef objResult As EposDataImport.cPreSalesBookingResult) As EposDataImport.cPreSalesDetail()
 
         Dim objDetail() As EposDataImport.cPreSalesDetail = Nothing
-        Dim szLastError As String = String.Empty
 
         If SetupService() Then
 

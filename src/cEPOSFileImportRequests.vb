@@ -120,7 +120,7 @@ Public Class cEPOSFileImportRequests : Inherits cServiceBase : Implements IDispo
 
         Dim szURL As String = WebServiceURL & "/" & ServiceName
         If InBackupMode Then
-            szURL = If(InStr(1, WebServiceURL, "https:", CompareMethod.Text) = 1, "Https://", "Http://") & BackupDomain & "/FileImportService/" & ServiceName
+            szURL = BackupScheme & BackupDomain & "/FileImportService/" & ServiceName
         End If
 
         Try
@@ -197,7 +197,6 @@ Public Class cEPOSFileImportRequests : Inherits cServiceBase : Implements IDispo
         Dim bRetryPass As Boolean = False
         Dim objRet As cResult = Nothing
         Dim iMaxPass As Integer
-        Dim szError As String = String.Empty
         Dim lFileStartPos, lBatchSize As Long
         Dim szShortFileName As String = String.Empty
         objFileStream = Nothing

@@ -106,7 +106,7 @@ Public Class cLoyaltyRequests
         szServiceUrl = Me.WebServiceURL & "/" & Me.ServiceName
 
         'Are we in backup mode? The backup server takes the main server's scheme.
-        If InBackupMode = True Then szServiceUrl = If(InStr(1, Me.WebServiceURL, "https:", CompareMethod.Text) = 1, "Https://", "Http://") & Me.BackupDomain & "/LoyaltyWebService/" & Me.ServiceName
+        If InBackupMode = True Then szServiceUrl = Me.BackupScheme & Me.BackupDomain & "/LoyaltyWebService/" & Me.ServiceName
 
         Try
             m_objService.Url = szServiceUrl

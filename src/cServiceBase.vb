@@ -558,6 +558,16 @@ Public Class cServiceBase
         End Set
     End Property
 
+    ''' <summary>
+    ''' The scheme a backup address is built with: the main server's, so an https main server
+    ''' keeps https on its backup.
+    ''' </summary>
+    Protected ReadOnly Property BackupScheme() As String
+        Get
+            Return If(InStr(1, WebServiceURL, "https:", CompareMethod.Text) = 1, "Https://", "Http://")
+        End Get
+    End Property
+
     Public Property InBackupMode() As Boolean
         Get
             ' Reading this property clears the backup flag whenever BackupDomain is under 8
