@@ -194,7 +194,6 @@ Public Class cEPOSFileImportRequests : Inherits cServiceBase : Implements IDispo
                                 ByVal szFileName As String) As cResult
 
         Dim objFileStream As FileStream
-        Dim bRetryPass As Boolean = False
         Dim objRet As cResult = Nothing
         Dim iMaxPass As Integer
         Dim lFileStartPos, lBatchSize As Long
@@ -391,7 +390,6 @@ Public Class cEPOSFileImportRequests : Inherits cServiceBase : Implements IDispo
     End Function
     Public Function GetLicenceFile(ByVal lLicenceNo As Long) As cLicenceFileResult
         Dim objRet As cLicenceFileResult = Nothing
-        Dim szErr As String = String.Empty
 
         If SetupService_ForTELLERIO() Then
             Try
@@ -410,7 +408,6 @@ Public Class cEPOSFileImportRequests : Inherits cServiceBase : Implements IDispo
 
     Public Function GetPaymentCode(ByVal lLicenceNo As Long, ByVal szSerialNo As String) As cPaymentCodeResult
         Dim objRet As cPaymentCodeResult = Nothing
-        Dim szErr As String = String.Empty
 
         If SetupService_ForTELLERIO() Then
             Try
@@ -470,7 +467,6 @@ Public Class cEPOSFileImportRequests : Inherits cServiceBase : Implements IDispo
 
     Public Function GetPosLinkVersions() As cPosLinkReleaseResult()
         Dim objRet() As cPosLinkReleaseResult = Nothing
-        Dim szErr As String = String.Empty
 
         If SetupService_ForTELLERIO() Then
             Try
@@ -489,7 +485,6 @@ Public Class cEPOSFileImportRequests : Inherits cServiceBase : Implements IDispo
 
     Public Function PosLinkVersionValid(ByVal szVersion As String) As Boolean
         Dim bRet As Boolean = False
-        Dim szErr As String = String.Empty
 
         If SetupService_ForTELLERIO() Then
             Try
@@ -512,7 +507,6 @@ Public Class cEPOSFileImportRequests : Inherits cServiceBase : Implements IDispo
         Dim bRetryPass As Boolean = False
         Dim objRet As cGetUpdateFileResult = Nothing
         Dim iMaxPass, iPass As Integer
-        Dim szErr As String = String.Empty
 
         If iTillNo < 1 Then
             LastError = "No Terminal Number Setup"
@@ -554,7 +548,6 @@ Public Class cEPOSFileImportRequests : Inherits cServiceBase : Implements IDispo
         Dim bRetryPass As Boolean = False
         Dim objRet As cRemoveUpdateFileResult = Nothing
         Dim iMaxPass, iPass As Integer
-        Dim szErr As String = String.Empty
 
         If iTillNo < 1 Then
             LastError = "No Terminal Number Setup"
@@ -596,7 +589,6 @@ Public Class cEPOSFileImportRequests : Inherits cServiceBase : Implements IDispo
         Dim bRetryPass As Boolean = False
         Dim objRet As CategoryReturnStruct = Nothing
         Dim iMaxPass, iPass As Integer
-        Dim szErr As String = String.Empty
 
         If szCompanyCode.Length = 0 Then
             LastError = "No Company Code Setup"
@@ -634,7 +626,6 @@ Public Class cEPOSFileImportRequests : Inherits cServiceBase : Implements IDispo
         Dim bRetryPass As Boolean = False
         Dim objRet As ProductReturnStruct = Nothing
         Dim iMaxPass, iPass As Integer
-        Dim szErr As String = String.Empty
 
         If szCompanyCode.Length = 0 Then
             LastError = "No Company Code Setup"

@@ -83,7 +83,7 @@ Public Class cFourthAPI : Inherits cServiceBase : Implements IDisposable
         Dim bRetVal As Boolean = False
         Dim dblResult As Double = 0
         Dim objSalesDate As DateTime = Nothing
-        Dim szLine, szFormattedLine, szTempFileName, szFormattedDate As String
+        Dim szLine, szTempFileName, szFormattedDate As String
         Dim szFileNameShort As String = String.Empty
         Dim objReader As StreamReader = Nothing
         Dim szLogName As String

@@ -707,7 +707,6 @@ Public Class cLoyaltyRequests
 
     Public Function GetAddressFromPostCode(ByVal szPostCode As String) As LoyaltyWebService.cAddressResult
         Dim objReturn As LoyaltyWebService.cAddressResult = Nothing
-        Dim szServiceUrl As String = ""
 
         ' A single attempt: no CheckBackupDelay, no retry and no backup server. Any exception
         ' marks the terminal offline.

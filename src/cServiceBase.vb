@@ -246,7 +246,7 @@ Public Class cServiceBase
                     ' Mid is 1-based and takes iIndex characters, i.e. everything before the
                     ' extension. Example: "log.txt" on pass 3 becomes "log(3).txt".
                     szThisFile = Mid(szFileName, 1, iIndex)
-                    szThisFile += "(" & CStr(iPass) & ")"
+                    szThisFile += "(" & iPass & ")"
                     szThisFile += System.IO.Path.GetExtension(szFileName)
                 Else
                     szThisFile = szFileName
@@ -313,7 +313,7 @@ Public Class cServiceBase
 
                 If iIndex <> -1 Then
                     szThisFile = Mid(szFileName, 1, iIndex)
-                    szThisFile += "(" & CStr(iPass) & ")"
+                    szThisFile += "(" & iPass & ")"
                     szThisFile += System.IO.Path.GetExtension(szFileName)
                 Else
                     szThisFile = szFileName
