@@ -90,18 +90,18 @@ Public Class cFourthAPI : Inherits cServiceBase : Implements IDisposable
         szFileNameShort = Path.GetFileNameWithoutExtension(szFileName)
         szTempFileName = szAppPath & szFileNameShort & ".tmp"
         Dim szFileContent As String
-        Dim iDate, iMonth, iYear As Integer
+        Dim iDay, iMonth, iYear As Integer
         Dim bDateOK As Boolean
         Dim szLogLine As String = String.Empty
         bRetVal = False
 
         szLogLine = Now & "," & szLocation & "," & iEcrNo & ","
 
-        iDate = CInt(Mid(szFileNameShort, 1, 2))
+        iDay = CInt(Mid(szFileNameShort, 1, 2))
         iMonth = CInt(Mid(szFileNameShort, 3, 2))
         iYear = CInt(Mid(szFileNameShort, 5))
         Try
-            objSalesDate = New DateTime(iYear, iMonth, iDate)
+            objSalesDate = New DateTime(iYear, iMonth, iDay)
         Catch ex As Exception
             bDateOK = False
             Return bDateOK
