@@ -82,8 +82,8 @@ Public Class cPmsStandIn
     End Function
 
     Private Function FindRoom(ByVal eMethod As Integer, ByVal szParameter As String) As cRoom
-        ' Method 0 finds a room by its ID, 1 by its booking's room reference.
-        Return m_lstRooms.FirstOrDefault(Function(r) If(eMethod = 1, r.BookRef, r.RoomID) = szParameter)
+        ' A room is found by its booking's room reference, or else by its ID.
+        Return m_lstRooms.FirstOrDefault(Function(r) If(eMethod = epmsbkg_RoomFolioInfoReq_RetrievalMethod.RetrievalMethod_Booking_RoomRef, r.BookRef, r.RoomID) = szParameter)
     End Function
 
     Private Function FreeRooms(ByVal dtArrival As Date, ByVal dtDeparture As Date) As Integer
@@ -153,7 +153,7 @@ Public Class cPmsStandIn
     End Function
 
     Public Function pmsbkg_RoomFolioItemsAndBalance(ByVal SessionID As String, ByVal RoomID As String, ByVal FolioID As Integer, ByVal ItemFormat As Integer, ByRef RoomFolioItemsAndBalance As cpmsbkg_RoomFolioItemsAndBalance) As cResponse
-        Dim objRoom As cRoom = FindRoom(0, RoomID)
+        Dim objRoom As cRoom = FindRoom(epmsbkg_RoomFolioInfoReq_RetrievalMethod.RetrievalMethod_RoomID, RoomID)
         Dim arrItems() As cpmsbkg_RoomFolioItemsAndBalance_Item
 
         If BadSession(SessionID) IsNot Nothing Then Return BadSession(SessionID)
@@ -211,7 +211,7 @@ Public Class cPmsStandIn
     End Function
 
     Public Function pmsbkg_SetHouseKeepingCode(ByVal SessionID As String, ByVal RoomID As String, ByVal HouseKeepingCode As Integer) As cResponse
-        Dim objRoom As cRoom = FindRoom(0, RoomID)
+        Dim objRoom As cRoom = FindRoom(epmsbkg_RoomFolioInfoReq_RetrievalMethod.RetrievalMethod_RoomID, RoomID)
 
         If BadSession(SessionID) IsNot Nothing Then Return BadSession(SessionID)
         If objRoom Is Nothing Then Return Refused("Room " & RoomID & " not found")
