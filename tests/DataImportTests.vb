@@ -14,7 +14,7 @@ Public Class DataImportTests
     End Function
 
     <Fact>
-    Public Sub D1_TestWebServiceAtAnAddress()
+    Public Sub TestWebServiceAtAnAddress()
         Using objRequests As New cEPOSDataImportRequests With {.WebServiceURL = "http://127.0.0.1:" & cSoapHost.FreePort(), .WebServiceTimeout = 10000}
             Dim objResult As cServiceTestResult = objRequests.TestWebService(m_objStandIns.URL, 1, "DEMO", "LOC1", "webuser", "webpass")
             Assert.Equal(cDataImportStandIn.VERSION, objResult.m_szVersion)
@@ -28,7 +28,7 @@ Public Class DataImportTests
     End Sub
 
     <Fact>
-    Public Sub D2_CompanyStatus()
+    Public Sub CompanyStatus()
         Using objRequests As cEPOSDataImportRequests = NewRequests()
             Assert.Equal(eNumCompanyResult.eCompanyOK, objRequests.CompanyStatus("DEMO").eStatus)
             Assert.Equal(eNumCompanyResult.eCompanyDoesNotExist, objRequests.CompanyStatus("NOPE").eStatus)
@@ -36,7 +36,7 @@ Public Class DataImportTests
     End Sub
 
     <Fact>
-    Public Sub D3_PreSalesBookingLeavesTheOpenListOnceFinalised()
+    Public Sub PreSalesBookingLeavesTheOpenListOnceFinalised()
         Using objRequests As cEPOSDataImportRequests = NewRequests()
             Dim objResult As cPreSalesBookingResult = Nothing
             Dim arrHeaders() As cPreSalesHeader = objRequests.GetPreSalesBookings("DEMO", "LOC1", 1, Date.Today, objResult)
@@ -56,7 +56,7 @@ Public Class DataImportTests
     End Sub
 
     <Fact>
-    Public Sub D4_UploadsAreKeptAndAnsweredFromWhatWasReceived()
+    Public Sub UploadsAreKeptAndAnsweredFromWhatWasReceived()
         Using objRequests As cEPOSDataImportRequests = NewRequests()
             Dim arrSales() As Byte = Text.Encoding.ASCII.GetBytes("SALE,1,12.50" & vbCrLf)
             Dim arrJournal() As Byte = Text.Encoding.ASCII.GetBytes("line one" & vbCrLf & "line two" & vbCrLf & "line three" & vbCrLf)
@@ -73,7 +73,7 @@ Public Class DataImportTests
     End Sub
 
     <Fact>
-    Public Sub D5_AddWastageAssignsTheNextNumber()
+    Public Sub AddWastageAssignsTheNextNumber()
         Using objRequests As cEPOSDataImportRequests = NewRequests()
             Dim arrRows() As cPosLinkWastageRow = {New cPosLinkWastageRow With {.m_szType = "PLU", .m_lOffset = 12, .m_lQty = 2, .m_dTotalVal = 7.5}}
             Dim objFirst As cPosLinkWastageResult = objRequests.AddWastage("DEMO", "LOC1", 1, 0, 1, 6, 2026, arrRows, "dropped")
@@ -87,7 +87,7 @@ Public Class DataImportTests
     End Sub
 
     <Fact>
-    Public Sub D6_ClockOnAndOffWithHoursWorked()
+    Public Sub ClockOnAndOffWithHoursWorked()
         Using objRequests As cEPOSDataImportRequests = NewRequests()
             Dim dtOn As Date = Date.Today.AddHours(9)
             Dim objRec As cTimeAttendanceRec = objRequests.TaLogonLogoff("DEMO", "LOC1", 55, eTAMode.eLogon, 1, "E55", 9.5, dtOn, True)
@@ -105,7 +105,7 @@ Public Class DataImportTests
     End Sub
 
     <Fact>
-    Public Sub D7_ThirdPartyLoyaltyPostedOnce()
+    Public Sub ThirdPartyLoyaltyPostedOnce()
         Using objRequests As cEPOSDataImportRequests = NewRequests()
             Assert.Equal(eNumErrorStatus.eNOError, objRequests.ProcessLANREVIALoyalty("DEMO", "LOC1", 1, "SITE1", "T900", Date.Now, "C123", False, 12.5).m_eNumErrorStatus)
             Assert.Equal(eNumErrorStatus.eError, objRequests.ProcessLANREVIALoyalty("DEMO", "LOC1", 1, "SITE1", "T900", Date.Now, "C123", False, 12.5).m_eNumErrorStatus)
@@ -114,7 +114,7 @@ Public Class DataImportTests
     End Sub
 
     <Fact>
-    Public Sub D8_EndTheSessionGivesTheNextNumberAndCountsTills()
+    Public Sub EndTheSessionGivesTheNextNumberAndCountsTills()
         Using objRequests As cEPOSDataImportRequests = NewRequests()
             Dim objFirst As EOS_RESULT = objRequests.EndTheSession("DEMO", "LOC1", "1,2,3", Date.Today)
             Dim objSecond As EOS_RESULT = objRequests.EndTheSession("DEMO", "LOC1", "2", Date.Today)

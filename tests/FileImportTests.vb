@@ -19,7 +19,7 @@ Public Class FileImportTests
     End Function
 
     <Fact>
-    Public Sub F1_TestWebService()
+    Public Sub TestWebService()
         Using objRequests As New cEPOSFileImportRequests With {.WebServiceTimeout = 10000}
             Dim objResult As cServiceTestResult = objRequests.TestWebService(m_objStandIns.URL, "DEMO", "LOC1", 1, "webuser", "webpass")
             Assert.Equal(cFileImportStandIn.VERSION, objResult.m_szVersion)
@@ -29,7 +29,7 @@ Public Class FileImportTests
     End Sub
 
     <Fact>
-    Public Sub F2_ImportFilesAndReadAnImageBack()
+    Public Sub ImportFilesAndReadAnImageBack()
         Using objRequests As cEPOSFileImportRequests = NewRequests()
             Dim arrFile() As Byte = Text.Encoding.ASCII.GetBytes("PLU,1,Beer" & vbCrLf & "PLU,2,Wine" & vbCrLf)
             Dim arrImage() As Byte = Enumerable.Range(0, 300).Select(Function(i) CByte(i Mod 256)).ToArray()
@@ -43,7 +43,7 @@ Public Class FileImportTests
     End Sub
 
     <Fact>
-    Public Sub F3_EmailFileIsSentInBlocksAndPutTogether()
+    Public Sub EmailFileIsSentInBlocksAndPutTogether()
         Dim szFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "F3_" & Guid.NewGuid().ToString("N") & ".csv")
         Dim arrData() As Byte = Enumerable.Range(0, 5120 * 2 + 700).Select(Function(i) CByte((i * 7) Mod 251)).ToArray()
         Dim objStandIn As cFileImportStandIn = CType(m_objStandIns.Host.StandIn("FileImportService.asmx"), cFileImportStandIn)
@@ -68,7 +68,7 @@ Public Class FileImportTests
     End Sub
 
     <Fact>
-    Public Sub F4_HeartBeatCountsPendingUpdatesAndGivesTheVersion()
+    Public Sub HeartBeatCountsPendingUpdatesAndGivesTheVersion()
         Using objRequests As cEPOSFileImportRequests = NewRequests()
             Dim objBeat As HeartBearResult_Result2 = objRequests.HeartBeat("DEMO", New cEcrInfo With {.m_szCompanyCode = "DEMO", .m_szLocation = "LOC1", .m_lTerminalNo = 2, .m_szCurrentVersion = "5.1.0"})
 
@@ -80,7 +80,7 @@ Public Class FileImportTests
     End Sub
 
     <Fact>
-    Public Sub F5_UpdatesAreListedFetchedAndRemoved()
+    Public Sub UpdatesAreListedFetchedAndRemoved()
         Using objRequests As cEPOSFileImportRequests = NewRequests()
             Dim objCheck As cCheckForUpdatesResult = objRequests.CheckForUpdates("DEMO", "LOC1", 1, "webuser", "webpass")
             Dim objFile As cGetUpdateFileResult
@@ -107,7 +107,7 @@ Public Class FileImportTests
     End Sub
 
     <Fact>
-    Public Sub F6_LicenceServerRefuses()
+    Public Sub LicenceServerRefuses()
         Using objRequests As cEPOSFileImportRequests = NewFixedAddressRequests()
             Dim objLicence As cLicenceFileResult = objRequests.GetLicenceFile(1234)
             Dim objPayment As cPaymentCodeResult = objRequests.GetPaymentCode(1234, "SN-1")
@@ -120,7 +120,7 @@ Public Class FileImportTests
     End Sub
 
     <Fact>
-    Public Sub F7_SubCategoriesAndProductPages()
+    Public Sub SubCategoriesAndProductPages()
         Using objRequests As cEPOSFileImportRequests = NewRequests()
             Dim objFirst As ProductReturnStruct = objRequests.GetProducts("DEMO", "LOC1", 0, 0, 1)
             Dim objNext As ProductReturnStruct = objRequests.GetProducts("DEMO", "LOC1", objFirst.arrProducts.Last().lID, 0, 1)

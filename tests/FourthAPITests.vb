@@ -13,7 +13,7 @@ Public Class FourthAPITests
     End Function
 
     <Fact>
-    Public Sub H1_LogonTakesASession()
+    Public Sub LogonTakesASession()
         Using objAPI As cFourthAPI = NewAPI()
             Assert.True(objAPI.Logon("fhuser", "fhpass"))
         End Using
@@ -23,7 +23,7 @@ Public Class FourthAPITests
     End Sub
 
     <Fact>
-    Public Sub H2_SubmitSalesWrapsSendsAndLogsTheResult()
+    Public Sub SubmitSalesWrapsSendsAndLogsTheResult()
         Dim szAppPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "H2_" & Guid.NewGuid().ToString("N")) & IO.Path.DirectorySeparatorChar
         Dim szSales As String = szAppPath & "14122026.xml"
         Dim szLog As String

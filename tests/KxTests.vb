@@ -14,7 +14,7 @@ Public Class KxTests
     End Function
 
     <Fact>
-    Public Sub K1_OccupantsByRoomNameAndSite()
+    Public Sub OccupantsByRoomNameAndSite()
         Using objKx As KXEpos.KxEPOS = NewKx()
             Assert.Equal({"Ann Smith"}, objKx.CheckRoomOccupant("a101", 1, 1).Results.Select(Function(o) o.PersonName))
             Assert.Empty(objKx.CheckRoomOccupant("B202", 1, 1).Results)
@@ -25,7 +25,7 @@ Public Class KxTests
     End Sub
 
     <Fact>
-    Public Sub K2_EventsAndSmartCards()
+    Public Sub EventsAndSmartCards()
         Using objKx As KXEpos.KxEPOS = NewKx()
             Assert.Equal({"501", "502"}, objKx.GetCurrentEvents(1, 1).Results.Select(Function(e) e.EventID))
             Assert.Equal("Summer School", objKx.CheckEvent(502).EventTitle)
@@ -39,7 +39,7 @@ Public Class KxTests
     End Sub
 
     <Fact>
-    Public Sub K3_RoomChargeRefusedUntilBarPostingIsEnabled()
+    Public Sub RoomChargeRefusedUntilBarPostingIsEnabled()
         Using objKx As KXEpos.KxEPOS = NewKx()
             Assert.Equal(KxError.CANNOT_POST_FROM_BAR, objKx.AddRoomCharge(13, 2, "BAR", "Drinks", 8.5, Date.Now).ErrorCode)
             Assert.Equal(KxError.NO_ERROR, objKx.EnableBarPosting(13, 2).ErrorCode)

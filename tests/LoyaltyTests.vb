@@ -14,7 +14,7 @@ Public Class LoyaltyTests
     End Function
 
     <Fact>
-    Public Sub L1_TestWebServiceAndCheckCompanyCode()
+    Public Sub TestWebServiceAndCheckCompanyCode()
         Using objRequests As cLoyaltyRequests = NewRequests()
             Assert.True(System.Net.ServicePointManager.CertificatePolicy.CheckValidationResult(Nothing, Nothing, Nothing, -2146762487))
             Assert.False(objRequests.CheckCompanyCode(""))
@@ -34,7 +34,7 @@ Public Class LoyaltyTests
     End Sub
 
     <Fact>
-    Public Sub L1_TestWebServiceAtNoServerAnswersAnError()
+    Public Sub TestWebServiceAtNoServerAnswersAnError()
         Using objRequests As cLoyaltyRequests = NewRequests()
             Dim objResult As cServiceTestResult = objRequests.TestWebService("http://127.0.0.1:" & cSoapHost.FreePort(), "DEMO", "LOC1", 1, "webuser", "webpass")
             Assert.Equal(eNumErrorStatus.eError, objResult.m_eCompanyError)
@@ -44,7 +44,7 @@ Public Class LoyaltyTests
     End Sub
 
     <Fact>
-    Public Sub L2_GetCardNoDropsLeadingZerosOnlyWhenAsked()
+    Public Sub GetCardNoDropsLeadingZerosOnlyWhenAsked()
         Dim objRequests As New cLoyaltyRequests
 
         Assert.Equal("0001020", objRequests.GetCardNo("0001020"))
@@ -55,7 +55,7 @@ Public Class LoyaltyTests
     End Sub
 
     <Fact>
-    Public Sub L3_SchemesRangesAndCardPages()
+    Public Sub SchemesRangesAndCardPages()
         Using objRequests As cLoyaltyRequests = NewRequests()
             Dim objSchemes As SmallSchemeReturnStruct = objRequests.GetAllSchemeRecords("DEMO")
             Dim objRanges As SmallLoyaltyCardRangeStruct = objRequests.GetAllLoyaltyCardRangeRecords("DEMO", "LOC1", 1)
@@ -71,7 +71,7 @@ Public Class LoyaltyTests
     End Sub
 
     <Fact>
-    Public Sub L4_SearchFieldsAndCustomerSearch()
+    Public Sub SearchFieldsAndCustomerSearch()
         Using objRequests As cLoyaltyRequests = NewRequests()
             Dim arrFields() As cSearchOptions = objRequests.GetSearchFields("DEMO", "LOC1", 1)
             Dim objSurname As cSearchOptions = arrFields.Single(Function(f) f.m_szFieldName = "Surname")
@@ -85,7 +85,7 @@ Public Class LoyaltyTests
     End Sub
 
     <Fact>
-    Public Sub L5_PointsAreGainedAndUsedNotPastTheBalance()
+    Public Sub PointsAreGainedAndUsedNotPastTheBalance()
         Using objRequests As cLoyaltyRequests = NewRequests()
             Dim lBefore As Long
             Dim objRedeem As RedeemStruct
@@ -109,7 +109,7 @@ Public Class LoyaltyTests
     End Sub
 
     <Fact>
-    Public Sub L6_GiftCardCreditDebitAndCodes()
+    Public Sub GiftCardCreditDebitAndCodes()
         Using objRequests As cLoyaltyRequests = NewRequests()
             Dim dBalance As Double = objRequests.GetGiftCardDetails("DEMO", "500002").CashBalance
             Dim objGift As GiftCardStruct
@@ -129,7 +129,7 @@ Public Class LoyaltyTests
     End Sub
 
     <Fact>
-    Public Sub L7_TopUpCashAndByCard()
+    Public Sub TopUpCashAndByCard()
         Using objRequests As cLoyaltyRequests = NewRequests()
             Dim dBefore As Double = objRequests.PosLinkGetCardDetails("DEMO", "LOC1", 1, "2001", 1, 6, 2026, False).CustomerDetails.CashValue
 
@@ -142,7 +142,7 @@ Public Class LoyaltyTests
     End Sub
 
     <Fact>
-    Public Sub L8_AddNewCardJoinsTheRangeScheme()
+    Public Sub AddNewCardJoinsTheRangeScheme()
         Using objRequests As cLoyaltyRequests = NewRequests()
             Dim objAdded As NewCardAddedStruct = objRequests.AddNewCard("DEMO", "LOC1", 0, "2500", 0, 0, "WEB")
             Dim objCard As CardStruct = objRequests.PosLinkGetCardDetails("DEMO", "LOC1", 1, "2500", 1, 6, 2026, False)
@@ -157,7 +157,7 @@ Public Class LoyaltyTests
     End Sub
 
     <Fact>
-    Public Sub L9_UseVoucherOnceThenRefused()
+    Public Sub UseVoucherOnceThenRefused()
         Using objRequests As cLoyaltyRequests = NewRequests()
             Dim objVoucher As cUseVoucherResult = objRequests.UseVoucher("DEMO", "LOC1", 1, "TENOFF", 0, 0, 0, 0, 0, 0, 7, 1, 30)
 
@@ -171,7 +171,7 @@ Public Class LoyaltyTests
     End Sub
 
     <Fact>
-    Public Sub L10_GetAddressFromPostCodeThroughTheProxySetting()
+    Public Sub GetAddressFromPostCodeThroughTheProxySetting()
         Using objRequests As New cLoyaltyRequests With {.UseProxy = True, .ProxyServer = "127.0.0.1", .ProxyPort = m_objStandIns.Host.Port, .WebServiceTimeout = 10000}
             Assert.False(objRequests.CheckCompanyCode(""))
             Dim objAddress As cAddressResult = objRequests.GetAddressFromPostCode("ab1 2cd")
@@ -183,7 +183,7 @@ Public Class LoyaltyTests
     End Sub
 
     <Fact>
-    Public Sub R1_RefusedConnectionFailsOverToTheBackupServer()
+    Public Sub RefusedConnectionFailsOverToTheBackupServer()
         Using objRequests As New cLoyaltyRequests With {.WebServiceURL = "http://127.0.0.1:" & cSoapHost.FreePort(), .BackupDomain = "127.0.0.1:" & m_objStandIns.Host.Port, .WebServiceTimeout = 10000}
             Assert.False(objRequests.InBackupMode)
             Assert.Equal(2, objRequests.GetMaxPass)
@@ -205,7 +205,7 @@ Public Class LoyaltyTests
     End Sub
 
     <Fact>
-    Public Sub R2_CommsFlagFollowsTheLastCallAndMissingCodesAreRefused()
+    Public Sub CommsFlagFollowsTheLastCallAndMissingCodesAreRefused()
         Using objRequests As cLoyaltyRequests = NewRequests()
             Assert.True(objRequests.CheckCompanyCode("DEMO"))
             Assert.True(cServiceBase.InterNetCommsOK)

@@ -18,7 +18,7 @@ Public Class PmsTests
     End Function
 
     <Fact>
-    Public Sub B1_SessionLogInCountAndLogOut()
+    Public Sub SessionLogInCountAndLogOut()
         Dim szSession As String = Nothing
         Dim szOther As String = "none"
         Dim iCount, iAfter As Integer
@@ -43,7 +43,7 @@ Public Class PmsTests
     End Sub
 
     <Fact>
-    Public Sub B2_RoomsAndGuests()
+    Public Sub RoomsAndGuests()
         Dim szSession As String = Nothing
         Dim objStatus As cpmsint_GetRoomStatus = Nothing
         Dim objFolio As cpmsbkg_RoomFolioInfo = Nothing
@@ -68,7 +68,7 @@ Public Class PmsTests
     End Sub
 
     <Fact>
-    Public Sub B3_RoomPostingShowsInTheFolioBalance()
+    Public Sub RoomPostingShowsInTheFolioBalance()
         Dim szSession As String = Nothing
         Dim objBalance As cpmsbkg_RoomFolioItemsAndBalance = Nothing
         Dim dBefore As Decimal
@@ -90,7 +90,7 @@ Public Class PmsTests
     End Sub
 
     <Fact>
-    Public Sub B4_ZPostingsAddUpByCode()
+    Public Sub ZPostingsAddUpByCode()
         Dim szSession As String = Nothing
 
         Using objPms As BraleRoWebServicePortal = LoggedIn(szSession)
@@ -102,7 +102,7 @@ Public Class PmsTests
     End Sub
 
     <Fact>
-    Public Sub B5_CodesAndHousekeeping()
+    Public Sub CodesAndHousekeeping()
         Dim szSession As String = Nothing
         Dim objAnal As cpmscfg_AnalList = Nothing
         Dim objPay As cpmscfg_PayTypeList = Nothing
@@ -125,7 +125,7 @@ Public Class PmsTests
     End Sub
 
     <Fact>
-    Public Sub B6_ReservationTakesAvailabilityAndCancellingGivesItBack()
+    Public Sub ReservationTakesAvailabilityAndCancellingGivesItBack()
         Dim szSession As String = Nothing
         Dim iNights As Integer = 2
         Dim objAvail As cpmsavl_CheckAvailability = Nothing
@@ -155,7 +155,7 @@ Public Class PmsTests
     End Sub
 
     <Fact>
-    Public Sub B7_CardPaymentIsDeclined()
+    Public Sub CardPaymentIsDeclined()
         Dim szSession As String = Nothing
         Dim objResponse As cICP_CardTxnResponse = Nothing
         Dim objRequest As New cICP_CardTxnRequest With {.Merchant = New cICP_CardTxnRequest_Merchant With {.GUID = "M1"},
@@ -173,7 +173,7 @@ Public Class PmsTests
     End Sub
 
     <Fact>
-    Public Sub B8_ReportsComeBackInTheTypedDataSets()
+    Public Sub ReportsComeBackInTheTypedDataSets()
         Dim szSession As String = Nothing
         Dim iVersion As Integer
         Dim objLatest As LatestAvailableReports = Nothing
@@ -198,7 +198,7 @@ Public Class PmsTests
     End Sub
 
     <Fact>
-    Public Sub B9_ClosingAPeriodOpensTheNext()
+    Public Sub ClosingAPeriodOpensTheNext()
         Dim szSession As String = Nothing
         Dim objPeriods As cpmsint_GetPeriodList = Nothing
         Dim objClosed As cpmsfoh_ClosePeriod = Nothing
