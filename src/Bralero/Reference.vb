@@ -49,9 +49,9 @@ Namespace Bralero
     Partial Public Class cICP_ConfirmTransactionRequest
         
         ''' <summary>
-        ''' Confirmation request. Its XmlType attribute binds it to a different XML namespace from
-        ''' every other type in this file. Changing that string changes the namespace written for
-        ''' this type's XML.
+        ''' Confirmation request. Its XmlType attribute binds it to the card service's XML namespace,
+        ''' not the RLXSOAP19 one of the PMS types. Changing that string changes the namespace written
+        ''' for this type's XML.
         ''' </summary>
         Private resultIDField As Integer
         
@@ -2141,8 +2141,8 @@ Namespace Bralero
     Partial Public Class cICP_PayerAuthRequest
         
         ''' <summary>
-        ''' This request and its item class are declared in a different XML namespace from every
-        ''' other type in this file. The namespace is part of each type's qualified XML name, so
+        ''' This request and its item class are declared in the card service's XML namespace, not the
+        ''' RLXSOAP19 one of the PMS types. The namespace is part of each type's qualified XML name, so
         ''' moving either one under the other namespace changes the names the service receives.
         ''' </summary>
         Private merchantIDField As String
@@ -4004,7 +4004,7 @@ Namespace Bralero
     ''' <summary>
     ''' Response wrapper for the arrivals call; it holds only the Arrivals array. The serializer
     ''' matches elements only inside this XML namespace, so the string must equal the service
-    ''' schema's namespace exactly. Every class in this file uses the same namespace.
+    ''' schema's namespace exactly. Every PMS class uses the same namespace.
     ''' DebuggerStepThrough makes the debugger step over these accessors. DesignerCategory("code")
     ''' opens the file in code view. The serializer needs a public parameterless constructor, so
     ''' adding a constructor with parameters also needs an explicit empty one.
