@@ -91,7 +91,6 @@ Public Class cFourthAPI : Inherits cServiceBase : Implements IDisposable
         szTempFileName = szAppPath & szFileNameShort & ".tmp"
         Dim szFileContent As String
         Dim iDay, iMonth, iYear As Integer
-        Dim bDateOK As Boolean
         Dim szLogLine As String = String.Empty
         bRetVal = False
 
@@ -103,8 +102,7 @@ Public Class cFourthAPI : Inherits cServiceBase : Implements IDisposable
         Try
             objSalesDate = New DateTime(iYear, iMonth, iDay)
         Catch ex As Exception
-            bDateOK = False
-            Return bDateOK
+            Return False
         End Try
 
         szFormattedDate = objSalesDate.Day.ToString.PadLeft(2, "0"c) & "/" & objSalesDate.Month.ToString.PadLeft(2, "0"c) & "/" & objSalesDate.Year

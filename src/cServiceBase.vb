@@ -789,12 +789,11 @@ Public Class cServiceBase
     End Sub
 
     ''' <summary>
-    ''' The base returns False because bOK is never set. Derived services override this to
-    ''' report their own setup result.
+    ''' The base returns False. Derived services override this to report their own setup
+    ''' result.
     ''' </summary>
     Public Overridable Function InitService() As Boolean
-        Dim bOK As Boolean
-        Return bOK
+        Return False
     End Function
 
 End Class
