@@ -44,7 +44,7 @@ Public Class FileImportTests
 
     <Fact>
     Public Sub EmailFileIsSentInBlocksAndPutTogether()
-        Dim szFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "F3_" & Guid.NewGuid().ToString("N") & ".csv")
+        Dim szFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "EmailFile_" & Guid.NewGuid().ToString("N") & ".csv")
         Dim arrData() As Byte = Enumerable.Range(0, 5120 * 2 + 700).Select(Function(i) CByte((i * 7) Mod 251)).ToArray()
         Dim objStandIn As cFileImportStandIn = CType(m_objStandIns.Host.StandIn("FileImportService.asmx"), cFileImportStandIn)
 

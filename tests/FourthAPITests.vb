@@ -24,7 +24,7 @@ Public Class FourthAPITests
 
     <Fact>
     Public Sub SubmitSalesWrapsSendsAndLogsTheResult()
-        Dim szAppPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "H2_" & Guid.NewGuid().ToString("N")) & IO.Path.DirectorySeparatorChar
+        Dim szAppPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "SubmitSales_" & Guid.NewGuid().ToString("N")) & IO.Path.DirectorySeparatorChar
         Dim szSales As String = szAppPath & "14122026.xml"
         Dim szLog As String
 
